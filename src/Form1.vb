@@ -85,6 +85,7 @@ Public Class Form1
                 End Using
             End Using
 
+            ListBox1.SelectionMode = SelectionMode.One
             ListBox1.DataSource = dt
             ListBox1.DisplayMember = "haslo"
 
@@ -96,7 +97,6 @@ Public Class Form1
 
         WebBrowser1.Navigate(AppDomain.CurrentDomain.BaseDirectory & "start.html")
         TextBox1.Select()
-        ListBox1.SelectionMode = SelectionMode.One
 
     End Sub
 
@@ -249,8 +249,7 @@ Public Class Form1
 
             Me.Cursor = Cursors.WaitCursor
             My.Computer.Network.DownloadFile("http://www.dictionary-updates.example/update7/sqlite.zip", AppDomain.CurrentDomain.BaseDirectory & "\sqlite.zip")
-            Dim shellType As Type = Type.GetTypeFromCLSID(New Guid("13709620-C279-11CE-A49E-444553540000"))
-            Dim shell As Shell32.Shell = CType(Activator.CreateInstance(shellType), Shell32.Shell)
+            Dim shell As Shell32.Shell = CType(CreateObject("Shell.Application"), Shell32.Shell)
             Dim zipped As Shell32.Folder = shell.NameSpace(AppDomain.CurrentDomain.BaseDirectory)
             Dim contained As Shell32.Folder = shell.NameSpace(AppDomain.CurrentDomain.BaseDirectory & "sqlite.zip")
             zipped.CopyHere(contained.Items, 16)
@@ -281,13 +280,9 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Label5_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label5.MouseDown
-        Label5.BorderStyle = BorderStyle.FixedSingle
-    End Sub
-
 
     Private Sub Label5_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.MouseEnter
-        ToolTip1.Show("Wyświetl ulubione", Label5)
+        ToolTip1.Show("Wyświetl ulubione", Label5, 0, Label5.Height)
     End Sub
 
 
@@ -296,17 +291,8 @@ Public Class Form1
     End Sub
 
 
-    Private Sub Label6_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.MouseDown
-        Label6.BorderStyle = BorderStyle.FixedSingle
-    End Sub
-
-
     Private Sub Label6_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.MouseEnter
-        ToolTip4.Show("Quiz - nauka rodzajników", Label6)
-    End Sub
-
-    Private Sub Label6_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.MouseUp
-        Label6.BorderStyle = BorderStyle.None
+        ToolTip4.Show("Quiz - nauka rodzajników", Label6, 0, Label6.Height)
     End Sub
 
     Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
@@ -317,31 +303,13 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Label4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label4.MouseDown
-        Label4.BorderStyle = BorderStyle.FixedSingle
-
-    End Sub
-
     Private Sub Label4_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.MouseEnter
-        ToolTip3.Show("Dodaj hasło do ulubionych", Label4)
+        ToolTip3.Show("Dodaj hasło do ulubionych", Label4, 0, Label4.Height)
 
-    End Sub
-
-    Private Sub Label3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label3.MouseDown
-        Label3.BorderStyle = BorderStyle.FixedSingle
     End Sub
 
     Private Sub Label3_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.MouseEnter
-        ToolTip2.Show("Aktualizacja bazy haseł Słownika", Label3)
-    End Sub
-
-    Private Sub Label3_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label3.MouseUp
-        Label3.BorderStyle = BorderStyle.None
-    End Sub
-
-
-    Private Sub Label4_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label4.MouseUp
-        Label4.BorderStyle = BorderStyle.None
+        ToolTip2.Show("Aktualizacja bazy haseł Słownika", Label3, 0, Label3.Height)
     End Sub
 
 
@@ -349,19 +317,7 @@ Public Class Form1
         Form4.Show()
     End Sub
 
-    Private Sub Label5_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label5.MouseUp
-        Label5.BorderStyle = BorderStyle.None
-    End Sub
-
-    Private Sub Label7_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label7.MouseDown
-        Label7.BorderStyle = BorderStyle.FixedSingle
-    End Sub
-
     Private Sub Label7_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label7.MouseEnter
-        ToolTip5.Show("O programie", Label7)
-    End Sub
-
-    Private Sub Label7_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label7.MouseUp
-        Label7.BorderStyle = BorderStyle.None
+        ToolTip5.Show("O programie", Label7, 0, Label7.Height)
     End Sub
 End Class

@@ -190,31 +190,4 @@ Public Class Form3
 
         Label2.Text = Lista(Numer)
     End Sub
-
-    ''' <summary>
-    ''' The border while the mouse is held gives the label a pressed look.
-    ''' </summary>
-    Private Sub Label7_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label7.MouseDown
-        Label7.BorderStyle = BorderStyle.FixedSingle
-    End Sub
-
-    Private Sub Label7_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label7.MouseUp
-        Label7.BorderStyle = BorderStyle.None
-    End Sub
-
-    Private Sub Label8_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label8.MouseDown
-        Label8.BorderStyle = BorderStyle.FixedSingle
-    End Sub
-
-    Private Sub Label8_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label8.MouseUp
-        Label8.BorderStyle = BorderStyle.None
-    End Sub
-
-    Private Sub Label9_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label9.MouseDown
-        Label9.BorderStyle = BorderStyle.FixedSingle
-    End Sub
-
-    Private Sub Label9_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label9.MouseUp
-        Label9.BorderStyle = BorderStyle.None
-    End Sub
 End Class
