@@ -20,31 +20,21 @@ Public Class Folder
         Me.Path = path
     End Sub
 
-    ''' <summary>The entries of the .zip file that this folder stands for.</summary>
-    Public Function Items() As FolderItems
-        Return New FolderItems(Path)
+    ''' <summary>The entries of the .zip file that this folder stands for, which CopyHere takes.</summary>
+    Public Function Items() As Folder
+        Return Me
     End Function
 
     ''' <summary>Unpacks the items into this folder; option 16 answers "Yes to all", so files that
     ''' are there already are overwritten.</summary>
     Public Sub CopyHere(vItem As Object, Optional vOptions As Object = 0)
-        Using archive As ZipArchive = ZipFile.OpenRead(CType(vItem, FolderItems).ZipPath)
+        Using archive As ZipArchive = ZipFile.OpenRead(CType(vItem, Folder).Path)
             For Each entry As ZipArchiveEntry In archive.Entries
                 Dim target As String = IO.Path.Combine(Path, entry.FullName)
                 Directory.CreateDirectory(IO.Path.GetDirectoryName(target))
                 If entry.Name <> "" Then entry.ExtractToFile(target, (CInt(vOptions) And 16) <> 0)
             Next
         End Using
-    End Sub
-
-End Class
-
-Public Class FolderItems
-
-    Friend ReadOnly ZipPath As String
-
-    Friend Sub New(zipPath As String)
-        Me.ZipPath = zipPath
     End Sub
 
 End Class
