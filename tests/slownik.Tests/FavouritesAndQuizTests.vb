@@ -1,5 +1,3 @@
-Imports slownik.My
-
 ''' <summary>Jobs 6 to 8: the favourites and the article quiz.</summary>
 Public Class FavouritesAndQuizTests
 

@@ -1,5 +1,3 @@
-Imports slownik.My
-
 ''' <summary>Jobs 1 to 5 and 9: the start, the look-ups, the update and the About window.</summary>
 Public Class MainWindowTests
 
