@@ -123,7 +123,7 @@ Partial Class Form1
         Me.ComboBox1.Location = New System.Drawing.Point(297, 477)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(297, 21)
-        Me.ComboBox1.Sorted = True
+        Me.ComboBox1.Sorted = False
         Me.ComboBox1.TabIndex = 11
         '
         'Label2

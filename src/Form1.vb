@@ -234,34 +234,39 @@ Public Class Form1
     Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
         Dim removeFileName As String
 
-        My.Computer.Network.DownloadFile("http://www.dictionary-updates.example/update7/info.dat", AppDomain.CurrentDomain.BaseDirectory & "\info.dat")
-        Dim NumberOfLines As Integer
-        FileOpen(1, AppDomain.CurrentDomain.BaseDirectory & "\info.dat", OpenMode.Input)
-        Do
-            NumberOfLines = LineInput(1)
+        Try
+            My.Computer.Network.DownloadFile("http://www.dictionary-updates.example/update7/info.dat", AppDomain.CurrentDomain.BaseDirectory & "\info.dat")
+            Dim NumberOfLines As Integer
+            FileOpen(1, AppDomain.CurrentDomain.BaseDirectory & "\info.dat", OpenMode.Input)
+            Do
+                NumberOfLines = LineInput(1)
 
-        Loop Until EOF(1)
-        FileClose(1)
-        removeFileName = AppDomain.CurrentDomain.BaseDirectory & "\info.dat"
-        Kill(removeFileName)
-        If NumberOfLines > ListBox1.Items.Count Then
-
-
-            Me.Cursor = Cursors.WaitCursor
-            My.Computer.Network.DownloadFile("http://www.dictionary-updates.example/update7/sqlite.zip", AppDomain.CurrentDomain.BaseDirectory & "\sqlite.zip")
-            Dim shell As Shell32.Shell = CType(CreateObject("Shell.Application"), Shell32.Shell)
-            Dim zipped As Shell32.Folder = shell.NameSpace(AppDomain.CurrentDomain.BaseDirectory)
-            Dim contained As Shell32.Folder = shell.NameSpace(AppDomain.CurrentDomain.BaseDirectory & "sqlite.zip")
-            zipped.CopyHere(contained.Items, 16)
-            removeFileName = AppDomain.CurrentDomain.BaseDirectory & "sqlite.zip"
+            Loop Until EOF(1)
+            FileClose(1)
+            removeFileName = AppDomain.CurrentDomain.BaseDirectory & "\info.dat"
             Kill(removeFileName)
-            Me.Cursor = Cursors.Default
-            MsgBox("Aktualizacja zakończona. Program zostanie teraz zrestartowany.", , "Aktualizacja")
-            Application.Restart()
-        Else
-            MsgBox("Brak aktualizacji", , "Aktualizacja")
+            If NumberOfLines > ListBox1.Items.Count Then
 
-        End If
+
+                Me.Cursor = Cursors.WaitCursor
+                My.Computer.Network.DownloadFile("http://www.dictionary-updates.example/update7/sqlite.zip", AppDomain.CurrentDomain.BaseDirectory & "\sqlite.zip")
+                Dim shell As Shell32.Shell = CType(CreateObject("Shell.Application"), Shell32.Shell)
+                Dim zipped As Shell32.Folder = shell.NameSpace(AppDomain.CurrentDomain.BaseDirectory)
+                Dim contained As Shell32.Folder = shell.NameSpace(AppDomain.CurrentDomain.BaseDirectory & "sqlite.zip")
+                zipped.CopyHere(contained.Items, 16)
+                removeFileName = AppDomain.CurrentDomain.BaseDirectory & "sqlite.zip"
+                Kill(removeFileName)
+                Me.Cursor = Cursors.Default
+                MsgBox("Aktualizacja zakończona. Program zostanie teraz zrestartowany.", , "Aktualizacja")
+                Application.Restart()
+            Else
+                MsgBox("Brak aktualizacji", , "Aktualizacja")
+
+            End If
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MsgBox(ex.Message)
+        End Try
 
 
     End Sub

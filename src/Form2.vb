@@ -23,11 +23,12 @@ Public Class Form2
         Dim k As Integer
         ListBox1.Items.Remove(ListBox1.SelectedItem)
         ' Output mode truncates the file, so the whole remaining list is rewritten, in sorted
-        ' order.
+        ' order; an empty list leaves one blank line, as in Button2_Click.
         FileOpen(1, System.AppDomain.CurrentDomain.BaseDirectory & "\ulubione.dat", OpenMode.Output)
         For k = 0 To ListBox1.Items.Count - 1 Step 1
             PrintLine(1, ListBox1.Items(k))
         Next
+        If ListBox1.Items.Count = 0 Then PrintLine(1, "")
         FileClose(1)
 
     End Sub

@@ -66,11 +66,12 @@ Public Class Form3
         FileClose(2)
 
         ' Czas is the smaller of minute and second divided by the larger, so it lies between 0 and
-        ' 1. At minute 12, second 48 it is 0.25, and with 40 nouns Numer becomes 10.
+        ' 1 (0 at minute 0, second 0). At minute 12, second 48 it is 0.25, and with 40 nouns Numer
+        ' becomes 10.
         If Second(TimeOfDay) > Minute(TimeOfDay) Then
             Czas = Minute(TimeOfDay) / Second(TimeOfDay)
         Else
-            Czas = Second(TimeOfDay) / Minute(TimeOfDay)
+            Czas = Second(TimeOfDay) / Math.Max(Minute(TimeOfDay), 1)
         End If
         Numer = Math.Abs(Int(Lista.Count * Czas))
         ' When minute equals second, Czas is 1 and Numer equals Count, so it is halved.
@@ -115,7 +116,7 @@ Public Class Form3
         If Second(TimeOfDay) > Minute(TimeOfDay) Then
             Czas = Minute(TimeOfDay) / Second(TimeOfDay)
         Else
-            Czas = Second(TimeOfDay) / Minute(TimeOfDay)
+            Czas = Second(TimeOfDay) / Math.Max(Minute(TimeOfDay), 1)
         End If
 
         Numer2 = Numer
@@ -148,7 +149,7 @@ Public Class Form3
         If Second(TimeOfDay) > Minute(TimeOfDay) Then
             Czas = Minute(TimeOfDay) / Second(TimeOfDay)
         Else
-            Czas = Second(TimeOfDay) / Minute(TimeOfDay)
+            Czas = Second(TimeOfDay) / Math.Max(Minute(TimeOfDay), 1)
         End If
 
         Numer2 = Numer
@@ -179,7 +180,7 @@ Public Class Form3
         If Second(TimeOfDay) > Minute(TimeOfDay) Then
             Czas = Minute(TimeOfDay) / Second(TimeOfDay)
         Else
-            Czas = Second(TimeOfDay) / Minute(TimeOfDay)
+            Czas = Second(TimeOfDay) / Math.Max(Minute(TimeOfDay), 1)
         End If
 
         Numer2 = Numer

@@ -16,7 +16,7 @@ Public Class FavouritesAndQuizTests
     End Sub
 
     <Fact>
-    Sub FavouritesWindowListsShowsRemovesAndClears()
+    Sub FavouritesWindowListsShowsRemovesAndClearsAndKeepsALineWhenTheLastIsRemoved()
         File.WriteAllLines(InFolder("ulubione.dat"), {"", "Stadt", "Baum"})
         Dim form = MainWindow()
         Click(form.Label5)
@@ -33,6 +33,12 @@ Public Class FavouritesAndQuizTests
         favourites.Close()
         Click(form.Label5)
         Assert.Empty(MyProject.Forms.Form2.ListBox1.Items)
+        MyProject.Forms.Form2.Close()
+        File.WriteAllLines(InFolder("ulubione.dat"), {"Baum"})
+        Click(form.Label5)
+        MyProject.Forms.Form2.ListBox1.SelectedItem = "Baum"
+        MyProject.Forms.Form2.Button1.PerformClick()
+        Assert.Equal({""}, File.ReadAllLines(InFolder("ulubione.dat")))
         MyProject.Forms.Form2.Close()
     End Sub
 

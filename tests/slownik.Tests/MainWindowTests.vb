@@ -49,7 +49,7 @@ Public Class MainWindowTests
         Raise(form.TextBox2, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Assert.Equal({"Gebäude", "Haus"}, Found(form))
         form.ComboBox1.SelectedIndex = -1
-        form.ComboBox1.SelectedIndex = Array.IndexOf(Found(form), "Gebäude")
+        form.ComboBox1.SelectedIndex = form.ComboBox1.FindStringExact("Gebäude")
         Assert.Equal("Gebäude", form.ListBox1.Text)
         Assert.Contains(">Gebäude <i>n</i> <b>budynek</b><", Shown())
     End Sub
@@ -72,7 +72,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Sub UpdateWithNoGreaterNumberOnTheLastLineFindsNone()
+    Sub UpdateFindsNoneWithNoGreaterNumberOnTheLastLineAndReportsAFailedDownload()
         Dim form = MainWindow()
         Dim served As String = Path.Combine(Path.GetTempPath(), "slownik-update")
         Directory.CreateDirectory(Path.Combine(served, "update7"))
@@ -87,6 +87,9 @@ Public Class MainWindowTests
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & port)
         Assert.Equal("Brak aktualizacji", MessageOf(Sub() Click(form.Label3)))
         Assert.False(File.Exists(InFolder("info.dat")))
+        File.WriteAllText(Path.Combine(served, "update7", "info.dat"), CStr(form.ListBox1.Items.Count + 1))
+        Assert.Contains("404", MessageOf(Sub() Click(form.Label3)))
+        Assert.Equal(Cursors.Default, form.Cursor)
     End Sub
 
     <Fact>
