@@ -236,24 +236,24 @@ Public Class Form1
 
         Try
             My.Computer.Network.DownloadFile("http://www.dictionary-updates.example/update7/info.dat", AppDomain.CurrentDomain.BaseDirectory & "\info.dat")
-            Dim NumberOfLines As Integer
+            Dim NumberOfWords As Integer
             FileOpen(1, AppDomain.CurrentDomain.BaseDirectory & "\info.dat", OpenMode.Input)
             Do
-                NumberOfLines = LineInput(1)
+                NumberOfWords = LineInput(1)
 
             Loop Until EOF(1)
             FileClose(1)
             removeFileName = AppDomain.CurrentDomain.BaseDirectory & "\info.dat"
             Kill(removeFileName)
-            If NumberOfLines > ListBox1.Items.Count Then
+            If NumberOfWords > ListBox1.Items.Count Then
 
 
                 Me.Cursor = Cursors.WaitCursor
                 My.Computer.Network.DownloadFile("http://www.dictionary-updates.example/update7/sqlite.zip", AppDomain.CurrentDomain.BaseDirectory & "\sqlite.zip")
-                Dim shell As Shell32.Shell = CType(CreateObject("Shell.Application"), Shell32.Shell)
-                Dim zipped As Shell32.Folder = shell.NameSpace(AppDomain.CurrentDomain.BaseDirectory)
-                Dim contained As Shell32.Folder = shell.NameSpace(AppDomain.CurrentDomain.BaseDirectory & "sqlite.zip")
-                zipped.CopyHere(contained.Items, 16)
+                Dim shell As Shell32.Shell = CreateObject("Shell.Application")
+                Dim destination As Shell32.Folder = shell.NameSpace(AppDomain.CurrentDomain.BaseDirectory)
+                Dim archive As Shell32.Folder = shell.NameSpace(AppDomain.CurrentDomain.BaseDirectory & "sqlite.zip")
+                destination.CopyHere(archive.Items, 16)
                 removeFileName = AppDomain.CurrentDomain.BaseDirectory & "sqlite.zip"
                 Kill(removeFileName)
                 Me.Cursor = Cursors.Default
