@@ -137,7 +137,7 @@ Public Class Form1
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
-        Dim slowo1 As String
+        Dim definicja As String
         Slowo = ListBox1.Text
         Dim result As Integer
         Dim ds As DataSet
@@ -165,23 +165,23 @@ Public Class Form1
             ListBox2.DataSource = dt
             ListBox2.DisplayMember = "definicja"
             If ListBox2.Items.Count > 1 Then
-                If Strings.Left(CStr(CType(ListBox2.Items.Item(0), DataRowView)(0)), 1) = UCase(Strings.Left(CStr(CType(ListBox2.Items.Item(0), DataRowView)(0)), 1)) Then
+                If Strings.Left(CType(ListBox2.Items(0), DataRowView)(0), 1) = UCase(Strings.Left(CType(ListBox2.Items(0), DataRowView)(0), 1)) Then
                     If Strings.Left(ListBox1.Text, 1) = UCase(Strings.Left(ListBox1.Text, 1)) Then
-                        slowo1 = CStr(CType(ListBox2.Items.Item(0), DataRowView)(0))
+                        definicja = CType(ListBox2.Items(0), DataRowView)(0)
                     Else
-                        slowo1 = CStr(CType(ListBox2.Items.Item(1), DataRowView)(0))
+                        definicja = CType(ListBox2.Items(1), DataRowView)(0)
                     End If
                 ElseIf Strings.Left(ListBox1.Text, 1) = UCase(Strings.Left(ListBox1.Text, 1)) Then
-                    slowo1 = CStr(CType(ListBox2.Items.Item(1), DataRowView)(0))
+                    definicja = CType(ListBox2.Items(1), DataRowView)(0)
                 Else
-                    slowo1 = CStr(CType(ListBox2.Items.Item(0), DataRowView)(0))
+                    definicja = CType(ListBox2.Items(0), DataRowView)(0)
                 End If
             Else
-                slowo1 = ListBox2.Text()
+                definicja = ListBox2.Text
             End If
 
             FileOpen(4, AppDomain.CurrentDomain.BaseDirectory & "\temp.html", OpenMode.Output)
-            Print(4, "<html><head><meta charset=" & Chr(34) & "cp1250" & Chr(34) & "> </head><body style=" & Chr(34) & "font-family: Verdana; font-size: 14px; background-color: white; color: Black" & Chr(34) & ">" & slowo1 & "</body></html>")
+            Print(4, "<html><head><meta charset=" & Chr(34) & "cp1250" & Chr(34) & "> </head><body style=" & Chr(34) & "font-family: Verdana; font-size: 14px; background-color: white; color: Black" & Chr(34) & ">" & definicja & "</body></html>")
             FileClose(4)
             WebBrowser1.Navigate(AppDomain.CurrentDomain.BaseDirectory & "temp.html")
 
@@ -220,7 +220,7 @@ Public Class Form1
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        ListBox1.Text = ComboBox1.Text()
+        ListBox1.Text = ComboBox1.Text
     End Sub
 
     Private Sub MenuStrip1_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
