@@ -16,7 +16,6 @@ Public Class Form1
     Sub loadbase()
 
         Dim szukany As String = TextBox2.Text
-        Dim result As Integer
         Dim ds As DataSet
         Dim dt As DataTable
         Dim Zapytanie As String
@@ -39,7 +38,7 @@ Public Class Form1
                     cmd.Parameters.AddWithValue("@szukany", szukany)
                     con.Open() 'otwarcie połączenia
                     Using Sadapter As New SQLiteDataAdapter(cmd)
-                        result = Sadapter.Fill(ds)
+                        Sadapter.Fill(ds)
                         dt = ds.Tables(0)
                     End Using
                 End Using
@@ -61,7 +60,6 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim result As Integer
         Dim ds As DataSet
         Dim dt As DataTable
         Dim Zapytanie As String
@@ -79,7 +77,7 @@ Public Class Form1
                 Using cmd As New SQLiteCommand(Zapytanie, con)
                     con.Open() 'otwarcie połączenia
                     Using Sadapter As New SQLiteDataAdapter(cmd)
-                        result = Sadapter.Fill(ds)
+                        Sadapter.Fill(ds)
                         dt = ds.Tables(0)
                     End Using
                 End Using
@@ -139,7 +137,6 @@ Public Class Form1
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         Dim definicja As String
         Slowo = ListBox1.Text
-        Dim result As Integer
         Dim ds As DataSet
         Dim dt As DataTable
         Dim Zapytanie As String
@@ -156,7 +153,7 @@ Public Class Form1
                     cmd.Parameters.AddWithValue("@slowo", Slowo)
                     con.Open() 'otwarcie połączenia
                     Using Sadapter As New SQLiteDataAdapter(cmd)
-                        result = Sadapter.Fill(ds)
+                        Sadapter.Fill(ds)
                         dt = ds.Tables(0)
                     End Using
                 End Using
